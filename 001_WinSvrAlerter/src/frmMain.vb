@@ -2,6 +2,8 @@ Imports System.IO
 
 Public Class frmMain
 
+    Private intCounter As Integer
+
 #Region "イベント・プロシージャ"
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
