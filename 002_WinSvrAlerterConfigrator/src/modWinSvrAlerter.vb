@@ -238,12 +238,10 @@ Module modWinSvrAlerter
     Public Sub CheckEventLog(ByVal strLogName As String, ByVal dgvLogRule As DataGridView, ByRef strMailMessage As String)
         Dim el As New EventLog(strLogName, ".")
         Dim sb As New System.Text.StringBuilder
-        Dim strWork As String = ""
         strMailMessage = ""
         For i As Integer = el.Entries.Count - 1 To 0 Step -1
-            strWork = CStr(el.Entries(i).TimeWritten)
             ' 過去ログを無視する
-            If CDate(strWork) >= CDate(DateAdd(DateInterval.Day, -1, CDate(strWork))) Then
+            If el.Entries(i).TimeWritten >= dtLastChecked Then
                 If ExtractEventLog(el.Entries(i), dgvLogRule) = 1 Then
                     strMailMessage = strMailMessage & AssembleEventLogMessage(el.Entries(i))
                 End If
@@ -465,7 +463,7 @@ Module modWinSvrAlerter
     End Sub
 
 
-    Public Function LoadRules(ByVal strFilename As String, ByVal strError As String, _
+    Public Function LoadRules(ByVal strFilename As String, ByRef strError As String, _
         ByRef dgvSystemLog As DataGridView, _
         ByRef dgvSecurityLog As DataGridView, _
         ByRef dgvApplicationLog As DataGridView, _
