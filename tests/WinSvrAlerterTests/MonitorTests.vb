@@ -66,6 +66,7 @@ Public Class MonitorTests
                 Assert.True(Dialogs.PumpUntil(Function() smtp.Messages.Count = 1 AndAlso dlg.Messages.Count = 1, 30))
                 Dim strMail As String = Nothing
                 smtp.Messages.TryPeek(strMail)
+                Assert.Contains("To: admin@localhost", strMail)
                 Assert.Contains("■イベントログ（システム）■", strMail)
                 Assert.Contains("ディスクの空きが不足しています", strMail)
 
