@@ -70,6 +70,7 @@ Public Class frmAplSettings
         '入力チェックOK？にここを通って設定をセーブしてOK
         '入力チェックNG?にここで引っかかってOK
         Dim strErrorMsg As String = ""
+        Dim intPort As Integer
 
         ' Trim makes a whitespace-only entry count as empty.
         If Trim(txtSmtpServer.Text) = "" Then
@@ -79,7 +80,8 @@ Public Class frmAplSettings
             Exit Sub
         End If
 
-        If Not IsNumeric(Trim(txtSmtpPort.Text)) Then
+        ' A port is a whole number from 1 to 65535.
+        If Not Integer.TryParse(Trim(txtSmtpPort.Text), intPort) OrElse intPort < 1 OrElse intPort > 65535 Then
             strErrorMsg = "サーバのポート（数字）を指定してください。"
             MessageBox.Show(strErrorMsg, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
             txtSmtpPort.Focus()
@@ -115,9 +117,10 @@ Public Class frmAplSettings
             Exit Sub
         End If
 
-        ' IsNumeric accepts decimals, which CInt rounds to even: "1.5" becomes 2 and passes, while
-        ' "2.5" becomes 2 as well.
-        If CInt(Trim(txtInterval.Text)) < 2 Or CInt(Trim(txtInterval.Text)) > 1440 Then
+        ' IsNumeric accepts decimals, which are rounded to even: "1.5" becomes 2 and passes, while
+        ' "2.5" becomes 2 as well. Rounding a Double lets a number past the Integer range reach
+        ' this message.
+        If Math.Round(CDbl(Trim(txtInterval.Text))) < 2 Or Math.Round(CDbl(Trim(txtInterval.Text))) > 1440 Then
             strErrorMsg = "イベントログの監視間隔（2分～1440分）を正しく指定してください。"
             MessageBox.Show(strErrorMsg, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
             txtInterval.Focus()
@@ -137,7 +140,8 @@ Public Class frmAplSettings
         ' Account and password are stored even when SMTP authentication is off. Load refills the
         ' hidden boxes from them, so they reappear when the box is checked again.
         strSmtpAccountID = Trim(txtSmtpAccountID.Text)
-        strSmtpPassword = Trim(txtSmtpPassword.Text)
+        ' The password is kept as typed: a space may be part of it.
+        strSmtpPassword = txtSmtpPassword.Text
 
         '設定をファイルに保存
         SaveSettings(My.Application.Info.DirectoryPath & "\" & My.Settings.SETTINGFILE)
