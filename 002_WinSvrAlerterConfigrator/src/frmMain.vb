@@ -78,6 +78,7 @@ Public Class frmMain
 
         sc = New System.ServiceProcess.ServiceController("WinSvrAlerter")
         lblStatus.Text = GetServiceStatus(sc)
+        sc.Dispose()
 
         ' Only the exact text "停止" from GetServiceStatus counts as stopped. Any other state,
         ' including one still changing, locks the editors, so this literal must match what
@@ -139,6 +140,7 @@ Public Class frmMain
         ' The status is read once, right after the start request, so a service still starting
         ' counts as not stopped and the screen stays locked.
         lblStatus.Text = modWinSvrAlerter.GetServiceStatus(sc)
+        sc.Dispose()
         If lblStatus.Text = "停止" Then
             Call EnableScreen()
         Else
@@ -156,6 +158,7 @@ Public Class frmMain
         ' Likewise, a service still stopping keeps the screen locked until the state is read
         ' again.
         lblStatus.Text = GetServiceStatus(sc)
+        sc.Dispose()
         If lblStatus.Text = "停止" Then
             Call EnableScreen()
         Else

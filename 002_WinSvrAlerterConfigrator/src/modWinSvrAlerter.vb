@@ -173,7 +173,7 @@ Module modWinSvrAlerter
             Try
                 objSmtpClient.Send(objMailMessage)
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
             objMailMessage.Dispose()
         End Using
@@ -197,6 +197,9 @@ Module modWinSvrAlerter
                 .Body = strBody
             End With
 
+            ' A client of its own for each send: the last one may still count its send as running
+            ' (until smtp_SendCompleted returns), and it keeps that send's SSL and credentials.
+            smtp = New SmtpClient()
             smtp.Host = strSmtpServer
             smtp.Port = intSmtpPort
             smtp.Timeout = 60000
@@ -247,6 +250,7 @@ Module modWinSvrAlerter
                 End If
             End If
         Next
+        el.Dispose()
     End Sub
 
     Public Function GetEntryType(ByVal logEntry As EventLogEntry) As String
@@ -359,6 +363,7 @@ Module modWinSvrAlerter
             If ExtractServiceStatus(svcProc, dgvService, intServiceExist) = 1 Then
                 strMailMessage = strMailMessage & AssembleServiceMessage(svcProc)
             End If
+            svcProc.Dispose()
         Next
 
         For i As Integer = 0 To dgvService.Rows.Count - 1
@@ -437,19 +442,20 @@ Module modWinSvrAlerter
 
     Public Sub StartService(ByVal svcProc As ServiceController)
         On Error Resume Next
+        ' A start that fails still goes on to the wait, so the wait gives up after 30 seconds.
         If svcProc.Status = ServiceControllerStatus.Stopped Then
             svcProc.Start()
-            svcProc.WaitForStatus(ServiceControllerStatus.Running)
+            svcProc.WaitForStatus(ServiceControllerStatus.Running, New TimeSpan(0, 0, 30))
         ElseIf svcProc.Status = ServiceControllerStatus.Paused Then
             svcProc.[Continue]()
-            svcProc.WaitForStatus(ServiceControllerStatus.Running)
+            svcProc.WaitForStatus(ServiceControllerStatus.Running, New TimeSpan(0, 0, 30))
         End If
     End Sub
 
     Public Sub StopService(ByVal svcProc As ServiceController)
         On Error Resume Next
         svcProc.[Stop]()
-        svcProc.WaitForStatus(ServiceControllerStatus.Stopped)
+        svcProc.WaitForStatus(ServiceControllerStatus.Stopped, New TimeSpan(0, 0, 30))
     End Sub
 
     Sub ClearRules(ByRef dgvSystemLog As DataGridView, _
@@ -529,6 +535,7 @@ Module modWinSvrAlerter
             sr.Close()
 
         Catch ex As Exception
+            sr.Close()
             strError = "設定ファイル（" & strFilename & "）のロードに失敗しました！" & vbCrLf _
                 & ex.Message
             MessageBox.Show(strError, _
@@ -553,51 +560,51 @@ Module modWinSvrAlerter
 
         Dim enc As System.Text.Encoding = _
             System.Text.Encoding.GetEncoding("Shift_JIS")
-        Dim sw As New StreamWriter(strFilename, False, enc)
+        Using sw As New StreamWriter(strFilename, False, enc)
 
-        ' Event Log - System
-        For intRow = 0 To dgvSystemLog.Rows.Count - 2
-            sw.Write("System")
-            For intCol = 0 To dgvSystemLog.ColumnCount - 1
-                sw.Write(";")
-                sw.Write(dgvSystemLog.Rows(intRow).Cells(intCol).Value)
+            ' Event Log - System
+            For intRow = 0 To dgvSystemLog.Rows.Count - 2
+                sw.Write("System")
+                For intCol = 0 To dgvSystemLog.ColumnCount - 1
+                    sw.Write(";")
+                    sw.Write(dgvSystemLog.Rows(intRow).Cells(intCol).Value)
+                Next
+                sw.WriteLine()
             Next
-            sw.WriteLine()
-        Next
 
-        ' Event Log - Security
-        For intRow = 0 To dgvSecurityLog.Rows.Count - 2
-            sw.Write("Security")
-            For intCol = 0 To dgvSecurityLog.ColumnCount - 1
-                sw.Write(";")
-                sw.Write(dgvSecurityLog.Rows(intRow).Cells(intCol).Value)
+            ' Event Log - Security
+            For intRow = 0 To dgvSecurityLog.Rows.Count - 2
+                sw.Write("Security")
+                For intCol = 0 To dgvSecurityLog.ColumnCount - 1
+                    sw.Write(";")
+                    sw.Write(dgvSecurityLog.Rows(intRow).Cells(intCol).Value)
+                Next
+                sw.WriteLine()
             Next
-            sw.WriteLine()
-        Next
-        ' Event Log - Application
-        For intRow = 0 To dgvApplicationLog.Rows.Count - 2
-            sw.Write("Application")
-            For intCol = 0 To dgvApplicationLog.ColumnCount - 1
-                sw.Write(";")
-                sw.Write(dgvApplicationLog.Rows(intRow).Cells(intCol).Value)
+            ' Event Log - Application
+            For intRow = 0 To dgvApplicationLog.Rows.Count - 2
+                sw.Write("Application")
+                For intCol = 0 To dgvApplicationLog.ColumnCount - 1
+                    sw.Write(";")
+                    sw.Write(dgvApplicationLog.Rows(intRow).Cells(intCol).Value)
+                Next
+                sw.WriteLine()
             Next
-            sw.WriteLine()
-        Next
-        ' Service
-        For intRow = 0 To dgvService.Rows.Count - 2
-            sw.Write("Service")
+            ' Service
+            For intRow = 0 To dgvService.Rows.Count - 2
+                sw.Write("Service")
 
-            ' サービス名、状態
-            For intCol = 0 To dgvService.ColumnCount - 1
+                ' サービス名、状態
+                For intCol = 0 To dgvService.ColumnCount - 1
+                    sw.Write(";")
+                    sw.Write(dgvService.Rows(intRow).Cells(intCol).Value)
+                Next
                 sw.Write(";")
-                sw.Write(dgvService.Rows(intRow).Cells(intCol).Value)
+                sw.Write(";")
+                sw.Write(";")
+                sw.WriteLine()
             Next
-            sw.Write(";")
-            sw.Write(";")
-            sw.Write(";")
-            sw.WriteLine()
-        Next
-        sw.Close()
+        End Using
     End Function
 
 
@@ -616,7 +623,7 @@ Module modWinSvrAlerter
 
         ' 暗号化する文字列
         Dim baseString As Byte() = _
-            System.Text.Encoding.ASCII.GetBytes(originalStr)
+            System.Text.Encoding.UTF8.GetBytes(originalStr)
 
         ' SymmetricAlgorithmオブジェクトの作成
         Dim objDES As New _
@@ -708,7 +715,7 @@ Module modWinSvrAlerter
             msOut.Close()
 
             ' byte配列をstringへ
-            Return System.Text.Encoding.ASCII.GetString(baseResult)
+            Return System.Text.Encoding.UTF8.GetString(baseResult)
 
         Catch ex As Exception
             Return ""

@@ -16,6 +16,7 @@ Public Enum ServiceControllerStatus
 End Enum
 
 Public Class ServiceController
+    Inherits System.ComponentModel.Component
 
     Private ReadOnly strName As String
 
@@ -51,8 +52,10 @@ Public Class ServiceController
         SetStatus(ServiceControllerStatus.Running)
     End Sub
 
-    Public Sub WaitForStatus(ByVal desiredStatus As ServiceControllerStatus)
+    Public Sub WaitForStatus(ByVal desiredStatus As ServiceControllerStatus, ByVal timeout As TimeSpan)
+        Dim dtEnd As Date = Now.Add(timeout)
         While Status <> desiredStatus
+            If Now > dtEnd Then Throw New TimeoutException("The service did not reach " & desiredStatus.ToString() & " in time.")
             Thread.Sleep(100)
         End While
     End Sub
