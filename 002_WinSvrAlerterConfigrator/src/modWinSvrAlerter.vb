@@ -18,7 +18,7 @@ Module modWinSvrAlerter
     Public strSmtpAccountID As String
     Public strSmtpPassword As String
     Public dtLastChecked As Date
-    Private WithEvents smtp As New SmtpClient()
+    Private WithEvents smtp As SmtpClient
     Private mailsent As Boolean
 
 
