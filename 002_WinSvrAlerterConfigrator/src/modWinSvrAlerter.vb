@@ -288,9 +288,8 @@ Module modWinSvrAlerter
         Dim res As Integer = 0
         ' 対象ルール
         Dim bRule_Target As Boolean
-        Dim bRule_Log_Type As Boolean
-        Dim _strSource As Boolean
-        Dim _strEventId As Boolean
+        Dim bRule_Source As Boolean
+        Dim bRule_EventId As Boolean
         Dim bRule_Category As Boolean
 
         For i As Integer = 0 To dgvLogRule.Rows.Count - 1
@@ -298,14 +297,14 @@ Module modWinSvrAlerter
                 bRule_Target = (dgvLogRule.Rows(i).Cells(1).Value = "*" Or _
                     dgvLogRule.Rows(i).Cells(1).Value = GetEntryType(logEntry))
                 If bRule_Target Then
-                    _strSource = (dgvLogRule.Rows(i).Cells(2).Value = "*" Or _
+                    bRule_Source = (dgvLogRule.Rows(i).Cells(2).Value = "*" Or _
                         dgvLogRule.Rows(i).Cells(2).Value = logEntry.Source)
-                    If _strSource Then
-                        _strEventId = (dgvLogRule.Rows(i).Cells(3).Value = "*" Or _
-                            dgvLogRule.Rows(i).Cells(3).Value() = GetEventId16(logEntry).ToString())
-                        If _strEventId Then
+                    If bRule_Source Then
+                        bRule_EventId = (dgvLogRule.Rows(i).Cells(3).Value = "*" Or _
+                            dgvLogRule.Rows(i).Cells(3).Value = GetEventId16(logEntry).ToString())
+                        If bRule_EventId Then
                             bRule_Category = (dgvLogRule.Rows(i).Cells(4).Value = "*" Or _
-                                dgvLogRule.Rows(i).Cells(4).Value = logEntry.Category())
+                                dgvLogRule.Rows(i).Cells(4).Value = logEntry.Category)
                             If bRule_Category Then
                                 res = 1
                             End If
@@ -316,14 +315,14 @@ Module modWinSvrAlerter
                 bRule_Target = (dgvLogRule.Rows(i).Cells(1).Value = "*" Or _
                     dgvLogRule.Rows(i).Cells(1).Value = GetEntryType(logEntry))
                 If bRule_Target Then
-                    _strSource = (dgvLogRule.Rows(i).Cells(2).Value = "*" Or _
+                    bRule_Source = (dgvLogRule.Rows(i).Cells(2).Value = "*" Or _
                         dgvLogRule.Rows(i).Cells(2).Value = logEntry.Source)
-                    If _strSource Then
-                        _strEventId = (dgvLogRule.Rows(i).Cells(3).Value = "*" Or _
-                            dgvLogRule.Rows(i).Cells(3).Value() = GetEventId16(logEntry).ToString())
-                        If _strEventId Then
+                    If bRule_Source Then
+                        bRule_EventId = (dgvLogRule.Rows(i).Cells(3).Value = "*" Or _
+                            dgvLogRule.Rows(i).Cells(3).Value = GetEventId16(logEntry).ToString())
+                        If bRule_EventId Then
                             bRule_Category = (dgvLogRule.Rows(i).Cells(4).Value = "*" Or _
-                                dgvLogRule.Rows(i).Cells(4).Value = logEntry.Category())
+                                dgvLogRule.Rows(i).Cells(4).Value = logEntry.Category)
                             If bRule_Category Then
                                 res = 0
                             End If
