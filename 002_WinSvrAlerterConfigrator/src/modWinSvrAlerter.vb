@@ -367,7 +367,7 @@ Module modWinSvrAlerter
 
         For i As Integer = 0 To dgvService.Rows.Count - 1
             If intServiceExist(i) = 0 Then
-                strMailMessage = strMailMessage & AssembleServiceMessage2(CStr(dgvService.Rows(i).Cells(0).Value))
+                strMailMessage = strMailMessage & AssembleServiceNotFoundMessage(CStr(dgvService.Rows(i).Cells(0).Value))
             ElseIf intServiceExist(i) = 1 Then
 
             End If
@@ -430,7 +430,7 @@ Module modWinSvrAlerter
         Return strMessage
     End Function
 
-    Public Function AssembleServiceMessage2(ByVal strService As String) As String
+    Public Function AssembleServiceNotFoundMessage(ByVal strService As String) As String
         Dim strMessage As String = ""
         Dim strLine As String = "-------------------------------"
         strMessage = "サービス名: " & strService & vbTab & _
