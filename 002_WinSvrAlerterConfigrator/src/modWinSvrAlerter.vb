@@ -26,8 +26,6 @@ Module modWinSvrAlerter
         Dim objDoc As New Xml.XmlDocument
         Dim nodeSettings, nodeChild As Xml.XmlNode
         Dim nodeList As Xml.XmlNodeList
-        Dim i As Integer
-        i = 0
         Try
             With objDoc
                 .PreserveWhitespace = False
@@ -69,9 +67,9 @@ Module modWinSvrAlerter
                 Next
             End With
             objDoc = Nothing
-        Catch exla As Xml.XmlException
+        Catch ex As Xml.XmlException
             MessageBox.Show("設定ファイル（" & strFilename & "）のロードに失敗しました！" & vbCrLf _
-                & exla.Message, _
+                & ex.Message, _
                 My.Application.Info.Title, _
                 MessageBoxButtons.OK, _
                 MessageBoxIcon.Exclamation, _
@@ -132,9 +130,9 @@ Module modWinSvrAlerter
             objDoc.Save(strFilename)
             objDoc = Nothing
             Return True
-        Catch exla As Xml.XmlException
+        Catch ex As Xml.XmlException
             MessageBox.Show("設定ファイル（" & strFilename & "）の保存に失敗しました！" & vbCrLf _
-                & exla.Message, _
+                & ex.Message, _
                 My.Application.Info.Title, _
                 MessageBoxButtons.OK, _
                 MessageBoxIcon.Exclamation, _
@@ -175,7 +173,6 @@ Module modWinSvrAlerter
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
             End Try
-            objMailMessage.Dispose()
         End Using
     End Sub
 
@@ -209,7 +206,7 @@ Module modWinSvrAlerter
             If intSmtpCredential = 1 Then
                 smtp.Credentials = New System.Net.NetworkCredential(strSmtpAccountID, strSmtpPassword)
             End If
-            smtp.SendAsync(objMailMessage, objMailMessage.[To].Item(0).Address.ToString())
+            smtp.SendAsync(objMailMessage, objMailMessage.[To].Item(0).Address)
             mailsent = True
 
         Catch ex As Exception
@@ -240,7 +237,6 @@ Module modWinSvrAlerter
 
     Public Sub CheckEventLog(ByVal strLogName As String, ByVal dgvLogRule As DataGridView, ByRef strMailMessage As String)
         Dim el As New EventLog(strLogName, ".")
-        Dim sb As New System.Text.StringBuilder
         strMailMessage = ""
         For i As Integer = el.Entries.Count - 1 To 0 Step -1
             ' 過去ログを無視する
@@ -496,7 +492,7 @@ Module modWinSvrAlerter
                     dgvSystemLog.Rows.Add()
                     intRow = dgvSystemLog.Rows.Count - 1
                     For i = 0 To dgvSystemLog.ColumnCount - 1
-                        dgvSystemLog.Rows(intRow).Cells(i).Value = CStr(strArray(i + 1))
+                        dgvSystemLog.Rows(intRow).Cells(i).Value = strArray(i + 1)
                     Next
 
                 ElseIf strArray(0) = "Security" Then
@@ -505,16 +501,16 @@ Module modWinSvrAlerter
                     dgvSecurityLog.Rows.Add()
                     intRow = dgvSecurityLog.Rows.Count - 1
                     For i = 0 To dgvSecurityLog.ColumnCount - 1
-                        dgvSecurityLog.Rows(intRow).Cells(i).Value = CStr(strArray(i + 1))
+                        dgvSecurityLog.Rows(intRow).Cells(i).Value = strArray(i + 1)
                     Next
 
                 ElseIf strArray(0) = "Application" Then
                     Dim intRow As Integer
                     Dim i As Integer
                     dgvApplicationLog.Rows.Add()
-                    intRow = CInt(dgvApplicationLog.Rows.Count - 1)
+                    intRow = dgvApplicationLog.Rows.Count - 1
                     For i = 0 To dgvApplicationLog.ColumnCount - 1
-                        dgvApplicationLog.Rows(intRow).Cells(i).Value = CStr(strArray(i + 1))
+                        dgvApplicationLog.Rows(intRow).Cells(i).Value = strArray(i + 1)
                     Next
                 ElseIf strArray(0) = "Service" Then
                     Dim intRow As Integer
@@ -523,7 +519,7 @@ Module modWinSvrAlerter
                     dgvService.Rows.Add()
                     intRow = dgvService.Rows.Count - 1
                     For i = 0 To dgvService.ColumnCount - 1
-                        dgvService.Rows(intRow).Cells(i).Value = CStr(strArray(i + 1))
+                        dgvService.Rows(intRow).Cells(i).Value = strArray(i + 1)
                     Next
                 End If
 
