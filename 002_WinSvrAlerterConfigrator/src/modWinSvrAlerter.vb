@@ -657,7 +657,7 @@ Module modWinSvrAlerter
     End Function
 
     ' 復号化
-    Public Function Decrypt(ByVal ecytStr As String) As String
+    Public Function Decrypt(ByVal encryptedStr As String) As String
 
         Dim strKey As String = "KEY_PLACEHOLDER!"
         Dim baseKey As Byte() = _
@@ -668,17 +668,17 @@ Module modWinSvrAlerter
         Dim baseVector As Byte() = _
          System.Text.Encoding.ASCII.GetBytes(strInit)
 
-        If ecytStr = "" Then
+        If encryptedStr = "" Then
             Return ""
         End If
         Try
             ' 16進文字列をByte配列に変換
             Dim intData As Integer _
-                = CInt(ecytStr.Length / 2)
+                = CInt(encryptedStr.Length / 2)
             Dim baseString(intData - 1) As Byte
             For i As Integer = 0 To intData - 1
                 baseString(i) = Byte.Parse( _
-                        ecytStr.Substring(i * 2, 2), _
+                        encryptedStr.Substring(i * 2, 2), _
                         System.Globalization.NumberStyles.AllowHexSpecifier)
             Next i
 
@@ -691,14 +691,14 @@ Module modWinSvrAlerter
             objDES.IV = baseVector
 
             ' 復号化オブジェクトの作成
-            Dim objEncrypt As _
+            Dim objDecrypt As _
                 System.Security.Cryptography.ICryptoTransform = _
                 objDES.CreateDecryptor()
 
             ' 関連付けるストリームを用意
             Dim msOut As New System.IO.MemoryStream()
             Dim csOut As New System.Security.Cryptography.CryptoStream( _
-                msOut, objEncrypt, _
+                msOut, objDecrypt, _
                 System.Security.Cryptography.CryptoStreamMode.Write)
 
             ' 復号化する文字列をストリームへ書き込む
