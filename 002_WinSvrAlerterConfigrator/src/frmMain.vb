@@ -332,26 +332,26 @@ Public Class frmMain
         Dim strMsgSec As String
         Dim strMsgSys As String
         Dim strMsgSvc As String
-        Dim strIner As String
+        Dim strDivider As String
 
         strMsgApl = ""
         strMsgSec = ""
         strMsgSys = ""
         strMsgSvc = ""
         strMsg = ""
-        strIner = "-------------------------------"
+        strDivider = "-------------------------------"
 
         Call CheckEventLog("Application", dgvApplicationLog, strMsgApl)
         ' A section gets its header only when it found something, in the order Application,
         ' Security, System, Service. If only System found entries, the body starts with the System
         ' header.
-        If strMsgApl <> "" Then strMsgApl = "■イベントログ（アプリケーション）■" & vbCrLf & strIner & vbCrLf & strMsgApl
+        If strMsgApl <> "" Then strMsgApl = "■イベントログ（アプリケーション）■" & vbCrLf & strDivider & vbCrLf & strMsgApl
         Call CheckEventLog("Security", dgvSecurityLog, strMsgSec)
-        If strMsgSec <> "" Then strMsgSec = "■イベントログ（セキュリティ）■" & vbCrLf & strIner & vbCrLf & strMsgSec
+        If strMsgSec <> "" Then strMsgSec = "■イベントログ（セキュリティ）■" & vbCrLf & strDivider & vbCrLf & strMsgSec
         Call CheckEventLog("System", dgvSystemLog, strMsgSys)
-        If strMsgSys <> "" Then strMsgSys = "■イベントログ（システム）■" & vbCrLf & strIner & vbCrLf & strMsgSys
+        If strMsgSys <> "" Then strMsgSys = "■イベントログ（システム）■" & vbCrLf & strDivider & vbCrLf & strMsgSys
         Call CheckServiceStatus(dgvService, strMsgSvc)
-        If strMsgSvc <> "" Then strMsgSvc = "■サービス■" & vbCrLf & strIner & vbCrLf & strMsgSvc
+        If strMsgSvc <> "" Then strMsgSvc = "■サービス■" & vbCrLf & strDivider & vbCrLf & strMsgSvc
         strMsg = strMsgApl & strMsgSec & strMsgSys & strMsgSvc
 
 
