@@ -131,7 +131,7 @@ Public Class frmAplSettings
         '値を設定
         intInterval = Trim(txtInterval.Text)
         strSmtpServer = Trim(txtSmtpServer.Text)
-        intSmtpPort = Trim(txtSmtpPort.Text)
+        intSmtpPort = intPort
         strMailSubject = Trim(txtMailTitle.Text)
         strMailFrom = Trim(txtMailFrom.Text)
         strMailTo = Trim(txtMailTo.Text)
